@@ -18,6 +18,12 @@ Module Module1
     Public _tlanhdao As String
     Public _bang As String
     ''' <summary>
+    ''' Runs the form whose class name is the one argument, fbandau when none is given.
+    ''' </summary>
+    Sub Main(ByVal args() As String)
+        Application.Run(Activator.CreateInstance(Type.GetType("chung." & If(args.Length > 0, args(0), "fbandau"))))
+    End Sub
+    ''' <summary>
     ''' Returns noidung of the first row whose ma equals vma, or an empty string when none matches.
     ''' Only vma is a parameter, and tenbang is pasted into the SQL as a table name.
     ''' </summary>
