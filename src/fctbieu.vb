@@ -40,14 +40,15 @@ Public Class fctbieu
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        ' Clearing the code makes the next save take the insert branch.
+        ' Clearing Tid makes the next save take the insert branch.
         tnoidung.Text = ""
         Tma.Text = ""
+        Tid.Text = ""
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim cmd As New OleDbCommand
-        If Tma.Text <> Nothing Then
+        If Tid.Text <> Nothing Then
             Call con.Open()
             Dim sqlup = "delete from " & _bang & " where id=?"
             cmd = New OleDbCommand(sqlup, con)
@@ -64,9 +65,9 @@ Public Class fctbieu
         Dim cmd As New OleDbCommand
         Call con.Open()
         Dim sqlup As String
-        ' A string compared with Nothing counts as empty in Visual Basic, so a blank code means
-        ' insert and any code means an update of the row held in the hidden Tid.
-        If (Tma.Text) <> Nothing Then
+        ' A string compared with Nothing counts as empty in Visual Basic, so a blank Tid means
+        ' insert and any id means an update of the row held in the hidden Tid.
+        If (Tid.Text) <> Nothing Then
             sqlup = "update " & _bang & " set madong=?,chitieu=? where id=?"
         Else
             sqlup = "insert into " & _bang & "(madong,chitieu) values (?,?)"
@@ -76,7 +77,7 @@ Public Class fctbieu
         ' the ? marks: madong, chitieu, then id for an update.
         cmd.Parameters.AddWithValue("@madong", Tma.Text)
         cmd.Parameters.AddWithValue("@chitieu", tnoidung.Text)
-        If (Tma.Text) <> Nothing Then
+        If (Tid.Text) <> Nothing Then
             cmd.Parameters.AddWithValue("@id", Tid.Text)
         End If
         cmd.ExecuteNonQuery()

@@ -45,17 +45,20 @@ Public Class fnhapch
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Me.ttenchuong.Text = ""
         Me.tmachuong.Text = ""
+        Me.Tid.Text = ""
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim DA As New OleDbCommand, s As String
-        ' Comparing a String with Nothing treats Nothing as an empty string, so an empty chapter
-        ' code field skips the delete.
-        If Me.tmachuong.Text <> Nothing Then
+        ' Comparing a String with Nothing treats Nothing as an empty string, so an empty Tid
+        ' skips the delete.
+        If Me.Tid.Text <> Nothing Then
             con.Open()
             s = "delete from nh where id=?"
             DA = New OleDbCommand(s, con)
-            DA.Parameters.AddWithValue("@id", Me.Tid.Text)
+            If Me.Tid.Text <> Nothing Then
+                DA.Parameters.AddWithValue("@id", Me.Tid.Text)
+            End If
             DA.ExecuteNonQuery()
             con.Close()
             DA.Dispose()
@@ -65,19 +68,25 @@ Public Class fnhapch
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' An empty chapter code field skips the update.
+        ' An empty chapter code field saves nothing; an empty Tid means insert.
         If Me.tmachuong.Text <> Nothing Then
             Dim DA As New OleDbCommand, s As String
             con.Open()
             ' OLE DB binds ? placeholders by position and ignores the parameter names, so the Add
             ' calls must follow the placeholder order.
-            s = "update nh set ch=?,tench=?,nh=?,tennh=? where id=?"
+            If Me.Tid.Text <> Nothing Then
+                s = "update nh set ch=?,tench=?,nh=?,tennh=? where id=?"
+            Else
+                s = "insert into nh (ch,tench,nh,tennh) values (?,?,?,?)"
+            End If
             DA = New OleDbCommand(s, con)
             DA.Parameters.AddWithValue("@ch", Me.tmachuong.Text)
             DA.Parameters.AddWithValue("@tench", Me.ttenchuong.Text)
             DA.Parameters.AddWithValue("@nh", Me.Tmanhom.Text)
             DA.Parameters.AddWithValue("@tennh", Me.Ttennhom.Text)
-            DA.Parameters.AddWithValue("@id", Me.Tid.Text)
+            If Me.Tid.Text <> Nothing Then
+                DA.Parameters.AddWithValue("@id", Me.Tid.Text)
+            End If
             DA.ExecuteNonQuery()
             con.Close()
             DA.Dispose()

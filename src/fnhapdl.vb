@@ -39,16 +39,17 @@ Public Class fnhapdl
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        ' Clearing the code switches Button1 to insert. Tid and Tchuong keep their values.
+        ' Clearing Tid switches Button1 to insert. Tchuong keeps its value.
         tnoidung.Text = ""
         Tma.Text = ""
+        Tid.Text = ""
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim cmd As OleDbCommand = New OleDbCommand
         con.Open()
         Dim sql_xoa As String
-        If Not (Tma.Text = Nothing) Then
+        If Not (Tid.Text = Nothing) Then
             sql_xoa = "delete from dl where id=?"
             cmd = New OleDbCommand(sql_xoa, con)
             ' CLng throws if Tid is empty or not numeric.
@@ -68,8 +69,8 @@ Public Class fnhapdl
         Dim sql_ud As String
 
         con.Open()
-        ' A non-empty code means update the row whose id is in Tid. An empty code means insert.
-        If Not (Tma.Text = Nothing) Then
+        ' A non-empty Tid means update the row with that id. An empty Tid means insert.
+        If Not (Tid.Text = Nothing) Then
             sql_ud = "update dl set ma=?,noidung=?,ch=? where id=?"
         Else
             sql_ud = "insert into dl(ma,noidung,ch) values (?,?,?)"
@@ -80,7 +81,7 @@ Public Class fnhapdl
         cmd.Parameters.AddWithValue("@ma", Tma.Text)
         cmd.Parameters.AddWithValue("@noidung", tnoidung.Text)
         cmd.Parameters.AddWithValue("@ch", Tchuong.Text)
-        If Not (Tma.Text = Nothing) Then
+        If Not (Tid.Text = Nothing) Then
             cmd.Parameters.AddWithValue("@id", CLng(Tid.Text))
         End If
         cmd.ExecuteNonQuery()

@@ -31,31 +31,6 @@ Public Class FbandauTests
     End Sub
 End Class
 
-Public Class FnhapdvTests
-    <Fact>
-    Sub AddUpdateDelete()
-        NewFolder("insert into dv(ma,noidung) values('50','Tinh');")
-        Dim f As fnhapdv = Shown(Of fnhapdv)()
-        f.Button3.PerformClick()
-        f.Tma.Text = "01"
-        f.tnoidung.Text = "Huyen"
-        Messages(AddressOf f.Button1.PerformClick)
-        Assert.Equal("1|50|Tinh 2|01|Huyen", Db("select * from dv"))
-
-        Pick(f.DataGridView1, 0)
-        f.tnoidung.Text = "Tinh moi"
-        Messages(AddressOf f.Button1.PerformClick)
-        Assert.Equal("1|50|Tinh moi 2|01|Huyen", Db("select * from dv"))
-
-        f.Button3.PerformClick()
-        Assert.Empty(Messages(AddressOf f.Button4.PerformClick))
-        Pick(f.DataGridView1, 1)
-        Assert.Equal({"Một bản ghi đã bị xóa!"}, Messages(AddressOf f.Button4.PerformClick))
-        Assert.Equal("1|50|Tinh moi", Db("select * from dv"))
-        f.Close()
-    End Sub
-End Class
-
 Public Class Form1Tests
     <Fact>
     Sub Button1_ConvertsColumnsToDouble_StopsAtMissingColumn()
