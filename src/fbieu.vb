@@ -67,7 +67,8 @@ Public Class fbieu
         End If
     End Sub
     Private Sub bthungt_Click(sender As Object, e As EventArgs) Handles bthungt.Click
-        ShowData(dluoi.CurrentRow.Index)
+        CurrentRow = dluoi.CurrentRow.Index
+        ShowData(CurrentRow)
         thung.Visible = False
     End Sub
 
@@ -95,7 +96,27 @@ Public Class fbieu
             ds.Tables("bieu").Clear()
             adb.Fill(ds, "bieu")
             adb.Dispose()
-            ShowData(0)
+            CurrentRow = 0
+            ShowData(CurrentRow)
+        End If
+    End Sub
+
+    Private Sub Bxoa_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bxoa.Click
+        ' An empty code deletes nothing.
+        If Not (Tmabieu.Text = vbNullString) Then
+            Dim cmd As New OleDbCommand("delete from dsbieu where id=?", con)
+            Dim adb As New OleDbDataAdapter("SELECT id,bieu,tenbieu FROM dsbieu", con)
+            con.Open()
+            cmd.Parameters.AddWithValue("@id", Tid.Text)
+            cmd.ExecuteNonQuery()
+            con.Close()
+            cmd.Dispose()
+            MsgBox("Một bản ghi đã bị xóa!")
+            ds.Tables("bieu").Clear()
+            adb.Fill(ds, "bieu")
+            adb.Dispose()
+            CurrentRow = 0
+            ShowData(CurrentRow)
         End If
     End Sub
 

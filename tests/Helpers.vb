@@ -29,35 +29,40 @@ Module Helpers
         Return Sql("tkt19/chung/chung.mdb", query)
     End Function
 
+    Private ReadOnly Texts As New List(Of String)
+    Private Dialog As Action(Of Form)
+
     ''' <summary>
-    ''' Runs act, closing each message box that it opens, and returns their texts. A dialog that it
-    ''' opens is handed to dialog, then closed.
+    ''' Runs act and returns the texts of the message boxes that it opened; a dialog that it opens
+    ''' is handed to dialog.
     ''' </summary>
     Function Messages(ByVal act As Action, Optional ByVal dialog As Action(Of Form) = Nothing) As List(Of String)
-        Dim texts As New List(Of String)
+        Texts.Clear()
+        Helpers.Dialog = dialog
+        act()
+        Return New List(Of String)(Texts)
+    End Function
+
+    ''' <summary>
+    ''' Shows a new form of type T. While it is open, a timer closes each message box, keeping its
+    ''' text, and each dialog, after handing it to Dialog.
+    ''' </summary>
+    Function Shown(Of T As {Form, New})() As T
+        Dim f As New T
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray()
-                                       If f.GetType().Name = "MessageBoxForm" Then
-                                           texts.Add(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f))
-                                           f.Close()
-                                       ElseIf f.Modal Then
-                                           dialog(f)
-                                           f.Close()
+                                   For Each open As Form In Application.OpenForms.Cast(Of Form).ToArray()
+                                       If open.GetType().Name = "MessageBoxForm" Then
+                                           Texts.Add(open.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(open))
+                                           open.Close()
+                                       ElseIf open.Modal Then
+                                           Dialog?.Invoke(open)
+                                           open.Close()
                                        End If
                                    Next
                                End Sub
+        AddHandler f.FormClosed, Sub() timer.Dispose()
         timer.Start()
-        Try
-            act()
-        Finally
-            timer.Dispose()
-        End Try
-        Return texts
-    End Function
-
-    Function Shown(Of T As {Form, New})() As T
-        Dim f As New T
         f.Show()
         Application.DoEvents()
         Return f

@@ -23,8 +23,8 @@ Public Class FbandauTests
     <Fact>
     Sub NoDatabase_ShowsMessageAndCloses()
         NewFolder(Nothing)
-        Dim f As New fbandau
-        Dim texts As List(Of String) = Messages(AddressOf f.Show)
+        Dim f As fbandau = Nothing
+        Dim texts As List(Of String) = Messages(Sub() f = Shown(Of fbandau)())
         Assert.StartsWith("Không đọc được dữ liệu", texts.Single())
         Assert.False(f.Visible)
         Assert.False(File.Exists("tkt19/chung/chung.mdb"))
