@@ -42,7 +42,7 @@ Public Class Form1Tests
         f.TextBox2.Text = "t"
         f.TextBox3.Text = "2"
         Assert.Equal({"da tao xong"}, Messages(AddressOf f.Button1.PerformClick))
-        Assert.Equal("01|12.5|3.0|real|real", Sql("data.t89", "select dv,d1,d2,typeof(d1),typeof(d2) from t"))
+        Assert.Equal("01|12.5|3.0|real|real", Sql("data.t89", "select *,typeof(d1),typeof(d2) from t"))
 
         f.TextBox2.Text = "u"
         f.TextBox3.Text = "3"
