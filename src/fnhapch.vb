@@ -56,9 +56,7 @@ Public Class fnhapch
             con.Open()
             s = "delete from nh where id=?"
             DA = New OleDbCommand(s, con)
-            If Me.Tid.Text <> Nothing Then
-                DA.Parameters.AddWithValue("@id", Me.Tid.Text)
-            End If
+            DA.Parameters.AddWithValue("@id", Me.Tid.Text)
             DA.ExecuteNonQuery()
             con.Close()
             DA.Dispose()
