@@ -1,6 +1,5 @@
 Public Class FbandauTests
-    Const Rows As String = "insert into tinh values('01','A'),('79','B');" &
-        "insert into huyen values('01','Ba Dinh','01'),('02','Hoan Kiem','01'),('60','Quan 1','79');" &
+    Const Rows As String = "insert into huyen values('01','Ba Dinh','01'),('02','Hoan Kiem','01'),('60','Quan 1','79');" &
         "update thongtin set coquan='Cuc',donvi='79',diadanh='X';" &
         "insert into dv(ma,noidung) values('50','Tinh'),('07','cu'),('x','chu');"
 
@@ -8,14 +7,14 @@ Public Class FbandauTests
     Sub LoadShowsProvincesAndThongtin_GhiLaiSavesProvinceAndItsDistricts()
         NewFolder(Rows)
         Dim f As fbandau = Shown(Of fbandau)()
-        Assert.Equal(2, f.fdonvi.Items.Count)
+        Assert.Equal(63, f.fdonvi.Items.Count)
         Assert.Equal("79", f.fdonvi.SelectedValue)
         Assert.Equal("Cuc", f.fcoquan.Text)
         Assert.Equal("X", f.fdiadanh.Text)
 
         f.fdonvi.SelectedValue = "01"
         Assert.Equal({"Thông tin đã được cập nhật!"}, Messages(AddressOf f.Bghi.PerformClick))
-        Assert.Equal("Cuc|01|X|A", Db("select coquan,donvi,diadanh,tendonvi from thongtin"))
+        Assert.Equal("Cuc|01|X|Hà Nội", Db("select coquan,donvi,diadanh,tendonvi from thongtin"))
         Assert.Equal("01|Ba Dinh 02|Hoan Kiem 50|Tinh", Db("select ma,noidung from dv order by ma"))
         f.Close()
     End Sub
