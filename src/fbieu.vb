@@ -16,13 +16,16 @@ Public Class fbieu
     End Sub
     Private Sub ShowData(ByVal CurrentRow)
         Try
-            ' Any error, such as an empty table, a row out of range or a DBNull value, is
-            ' swallowed, and the boxes not yet set keep their earlier text.
-            Tmabieu.Text = ds.Tables("bieu").Rows(CurrentRow).Item("bieu")
-            Ttenbieu.Text = ds.Tables("bieu").Rows(CurrentRow).Item("tenbieu")
+            ' A DBNull value shows as empty. A row out of range, as in an empty table, empties
+            ' the boxes, so that Ghi lại and Xóa touch no earlier row.
+            Tmabieu.Text = ds.Tables("bieu").Rows(CurrentRow).Item("bieu").ToString
+            Ttenbieu.Text = ds.Tables("bieu").Rows(CurrentRow).Item("tenbieu").ToString
             ' The hidden Tid box holds the row's id, which the update's WHERE clause relies on.
             Tid.Text = ds.Tables("bieu").Rows(CurrentRow).Item("id")
         Catch ex As Exception
+            Tmabieu.Text = ""
+            Ttenbieu.Text = ""
+            Tid.Text = ""
         End Try
     End Sub
     Private Sub ExitNow_Click(sender As Object, e As EventArgs) Handles ExitNow.Click

@@ -63,6 +63,23 @@ Public Class FbieuTests
     End Sub
 
     <Fact>
+    Sub NullName_GhiLaiSavesThatForm_XoaOfTheLastClearsTheBoxes()
+        NewFolder("insert into dsbieu values (1,'01','Bieu 1'),(2,'02',null);")
+        Dim f As fbieu = Shown(Of fbieu)()
+        f.Forward.PerformClick()
+        Assert.Equal("02  2", Shows(f))
+        f.Ttenbieu.Text = "Bieu 2"
+        f.Bupdate.PerformClick()
+        Assert.Equal("1|01|Bieu 1 2|02|Bieu 2", Db("select * from dsbieu"))
+
+        f.Bxoa.PerformClick()
+        f.Bxoa.PerformClick()
+        Assert.Equal("", Db("select * from dsbieu"))
+        Assert.Equal("  ", Shows(f))
+        f.Close()
+    End Sub
+
+    <Fact>
     Sub ChiTietBieu_OpensFctbieuOnNen_NoneForSomeForms()
         NewFolder(Rows & "create table nen05 (id integer primary key, chitieu text, madong text); insert into nen05 values (1,'Tong so','01');")
         Dim f As fbieu = Shown(Of fbieu)()
