@@ -46,6 +46,7 @@ Public Class fbandau
             MsgBox("Không đọc được dữ liệu - Đề nghị cài đặt AccessDatabaseEngine nếu chạy windows 32bit" & vbCrLf & _
                     " AccessDatabaseEngine_X64 nếu chạy windows 64bit!")
 
+            myConn.Close()
             Me.Close()
         End Try
 

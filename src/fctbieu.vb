@@ -20,9 +20,7 @@ Public Class fctbieu
         sql = "SELECT chitieu,madong,id from " & _bang
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, _bang)
-        If ds.Tables(_bang).Rows.Count > 0 Then
-            DataGridView1.DataSource = ds.Tables(_bang)
-        End If
+        DataGridView1.DataSource = ds.Tables(_bang)
         da.Dispose()
         ds.Dispose()
         con.Close()

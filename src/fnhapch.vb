@@ -18,10 +18,7 @@ Public Class fnhapch
         sql = "SELECT id,ch,tench,nh,tennh FROM ch"
         DA = New OleDbDataAdapter(sql, con)
         DA.Fill(DS, "ch")
-        ' With zero rows the grid keeps whatever it showed before.
-        If DS.Tables("ch").Rows.Count > 0 Then
-            DataGridView1.DataSource = DS.Tables("ch")
-        End If
+        DataGridView1.DataSource = DS.Tables("ch")
         DA.Dispose()
         DS.Dispose()
         con.Close()

@@ -18,10 +18,7 @@ Public Class fnhapdl
         sql = "SELECT id,ma,noidung,ch FROM dl"
         da = New OleDbDataAdapter(sql, con)
         da.Fill(ds, "dl")
-        ' With no rows, the grid keeps its previous data source.
-        If ds.Tables("dl").Rows.Count > 0 Then
-            Me.DataGridView1.DataSource = ds.Tables("dl")
-        End If
+        Me.DataGridView1.DataSource = ds.Tables("dl")
         da.Dispose()
         ds.Dispose()
         con.Close()

@@ -15,8 +15,7 @@ Public Class fnhapdv
         Me.Close()
     End Sub
     ''' <summary>
-    ''' Reloads the grid from table dv. If dv has no rows, DataSource is not reassigned, so the grid
-    ''' keeps whatever it showed before.
+    ''' Reloads the grid from table dv.
     ''' </summary>
     Sub loadluoi()
         Dim MyDA As OleDbDataAdapter
@@ -26,9 +25,7 @@ Public Class fnhapdv
         sql = "SELECT id,ma,noidung FROM dv"
         MyDA = New OleDbDataAdapter(sql, con)
         MyDA.Fill(dataset, "dv")
-        If dataset.Tables("dv").Rows.Count > 0 Then
-            DataGridView1.DataSource = dataset.Tables("dv")
-        End If
+        DataGridView1.DataSource = dataset.Tables("dv")
         MyDA.Dispose()
         dataset.Dispose()
         con.Close()
