@@ -19,7 +19,7 @@ insert into tinh values
   ('94', 'Sóc Trăng'), ('95', 'Bạc Liêu'), ('96', 'Cà Mau');
 create table huyen (ma text, noidung text, tinh text);
 create table thongtin (coquan text, donvi text, diadanh text, tendonvi text);
-insert into thongtin default values;
+insert into thongtin (donvi) values ('01');
 create table dv (id integer primary key, ma text, noidung text);
 create table dsbieu (id integer primary key, bieu text, tenbieu text);
 create table nh (id integer primary key, ch text, tench text, nh text, tennh text);

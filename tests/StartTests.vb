@@ -17,6 +17,11 @@ Public Class FbandauTests
         Assert.Equal("Cuc|01|X|Hà Nội", Db("select coquan,donvi,diadanh,tendonvi from thongtin"))
         Assert.Equal("01|Ba Dinh 02|Hoan Kiem 50|Tinh", Db("select ma,noidung from dv order by ma"))
         f.Close()
+
+        NewFolder()
+        f = Shown(Of fbandau)()
+        Assert.Equal({"Thông tin đã được cập nhật!"}, Messages(AddressOf f.Bghi.PerformClick))
+        f.Close()
     End Sub
 
     <Fact>
