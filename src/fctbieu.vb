@@ -4,7 +4,7 @@ Public Class fctbieu
     Dim sql As String
     Dim con As New OleDbConnection
 
-    Private Sub fnhapdv_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub fctbieu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         con.ConnectionString = _fchung
         Call loadluoi()
     End Sub

@@ -2,7 +2,7 @@ Imports System.Data.OleDb
 Public Class fnhapch
     Dim sql As String
     Dim con As New OleDbConnection
-    Private Sub fnhapdv_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub fnhapch_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         con.ConnectionString = _fchung
         loadluoi()
     End Sub

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Public Class fnhapdl
     Dim sql As String
     Private con As OleDbConnection = New OleDbConnection
-    Private Sub fnhapdv_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub fnhapdl_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         con.ConnectionString = _fchung
         loadluoi()
     End Sub
