@@ -46,17 +46,17 @@ Public Class fnhapch
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim DA As New OleDbCommand, s As String
+        Dim cmd As New OleDbCommand, s As String
         ' Comparing a String with Nothing treats Nothing as an empty string, so an empty Tid
         ' skips the delete.
         If Me.Tid.Text <> Nothing Then
             con.Open()
             s = "delete from nh where id=?"
-            DA = New OleDbCommand(s, con)
-            DA.Parameters.AddWithValue("@id", Me.Tid.Text)
-            DA.ExecuteNonQuery()
+            cmd = New OleDbCommand(s, con)
+            cmd.Parameters.AddWithValue("@id", Me.Tid.Text)
+            cmd.ExecuteNonQuery()
             con.Close()
-            DA.Dispose()
+            cmd.Dispose()
             MsgBox("Một bản ghi đã bị xóa!")
             loadluoi()
         End If
@@ -65,7 +65,7 @@ Public Class fnhapch
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' An empty chapter code field saves nothing; an empty Tid means insert.
         If Me.tmachuong.Text <> Nothing Then
-            Dim DA As New OleDbCommand, s As String
+            Dim cmd As New OleDbCommand, s As String
             con.Open()
             ' OLE DB binds ? placeholders by position and ignores the parameter names, so the Add
             ' calls must follow the placeholder order.
@@ -74,17 +74,17 @@ Public Class fnhapch
             Else
                 s = "insert into nh (ch,tench,nh,tennh) values (?,?,?,?)"
             End If
-            DA = New OleDbCommand(s, con)
-            DA.Parameters.AddWithValue("@ch", Me.tmachuong.Text)
-            DA.Parameters.AddWithValue("@tench", Me.ttenchuong.Text)
-            DA.Parameters.AddWithValue("@nh", Me.Tmanhom.Text)
-            DA.Parameters.AddWithValue("@tennh", Me.Ttennhom.Text)
+            cmd = New OleDbCommand(s, con)
+            cmd.Parameters.AddWithValue("@ch", Me.tmachuong.Text)
+            cmd.Parameters.AddWithValue("@tench", Me.ttenchuong.Text)
+            cmd.Parameters.AddWithValue("@nh", Me.Tmanhom.Text)
+            cmd.Parameters.AddWithValue("@tennh", Me.Ttennhom.Text)
             If Me.Tid.Text <> Nothing Then
-                DA.Parameters.AddWithValue("@id", Me.Tid.Text)
+                cmd.Parameters.AddWithValue("@id", Me.Tid.Text)
             End If
-            DA.ExecuteNonQuery()
+            cmd.ExecuteNonQuery()
             con.Close()
-            DA.Dispose()
+            cmd.Dispose()
             MsgBox("Một bản ghi đã được cập nhật!")
             loadluoi()
         End If
