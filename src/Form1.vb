@@ -11,7 +11,7 @@ Public Class Form1
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim sua As New OleDbConnection
         Dim sua1 As New OleDbCommand
-        Dim duongdan As String
+        Dim strSQL As String
         Dim sodw As Integer
         sua.ConnectionString = _sdriver & "Data Source=c:\tkt19\data\b020119.t89"
         ' Starting at 50 with the loop condition <= 50 means only column d50 is altered on each
@@ -19,9 +19,9 @@ Public Class Form1
         sodw = 50
         Do
             sua.Open()
-            duongdan = "alter table tdata1 ALTER COLUMN d" & sodw.ToString & " DOUBLE"
-            MsgBox(duongdan)
-            sua1 = New OleDbCommand(duongdan, sua)
+            strSQL = "alter table tdata1 ALTER COLUMN d" & sodw.ToString & " DOUBLE"
+            MsgBox(strSQL)
+            sua1 = New OleDbCommand(strSQL, sua)
             sua1.ExecuteNonQuery()
             sua1.Dispose()
             sua.Close()
@@ -33,20 +33,20 @@ Public Class Form1
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim sua As New OleDbConnection
         Dim sua1 As OleDbCommand
-        Dim duongdan As String
+        Dim strSQL As String
         Dim sodw As Integer
         sua.ConnectionString = _sdriver & "Data Source=c:\tkt19\data\b020119.t89"
         sua.Open()
         ' Builds tam with dv char(5) followed by d1 to d247 as double, 248 columns in all.
-        duongdan = "create table tam (dv char(5)"
+        strSQL = "create table tam (dv char(5)"
         sodw = 1
 
         Do
-            duongdan = duongdan & ",d" & sodw.ToString & " double"
+            strSQL = strSQL & ",d" & sodw.ToString & " double"
             sodw = sodw + 1
         Loop While sodw <= 247
-        duongdan = duongdan & ")"
-        sua1 = New OleDbCommand(duongdan, sua)
+        strSQL = strSQL & ")"
+        sua1 = New OleDbCommand(strSQL, sua)
         sua1.ExecuteNonQuery()
         sua1.Dispose()
         sua.Close()

@@ -32,11 +32,11 @@ Module Module1
         Dim reader As OleDbDataReader
         Dim strSQL As String
         Dim ket_qua As String
-        Dim conneciton As New OleDbConnection
-        conneciton.ConnectionString = duongdan
-        conneciton.Open()
+        Dim connection As New OleDbConnection
+        connection.ConnectionString = duongdan
+        connection.Open()
         strSQL = "SELECT ma,noidung FROM " & tenbang & " where ma=?"
-        command = New OleDbCommand(strSQL, conneciton)
+        command = New OleDbCommand(strSQL, connection)
         command.Parameters.AddWithValue("?", vma)
         reader = command.ExecuteReader()
         If reader.Read Then
@@ -46,7 +46,7 @@ Module Module1
         End If
         command.Dispose()
         reader.Dispose()
-        conneciton.Close()
+        connection.Close()
         Return ket_qua
     End Function
     ''' <summary>
@@ -56,13 +56,13 @@ Module Module1
     Sub suabang(ByVal fn As String, ByVal bang As String, ByVal slcot As Integer)
         Dim sua As New OleDbConnection
         Dim sua1 As New OleDbCommand
-        Dim duongdan As String
+        Dim strSQL As String
         Dim sodw As Integer
         sua.ConnectionString = _sdriver & "Data Source=" & fn
         sua.Open()
         For sodw = 1 To slcot
-            duongdan = "alter table " & bang & " ALTER COLUMN D" & sodw.ToString & " DOUBLE "
-            sua1 = New OleDbCommand(duongdan, sua)
+            strSQL = "alter table " & bang & " ALTER COLUMN D" & sodw.ToString & " DOUBLE "
+            sua1 = New OleDbCommand(strSQL, sua)
             sua1.ExecuteNonQuery()
         Next
         sua1.Dispose()
