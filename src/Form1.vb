@@ -10,7 +10,7 @@ Public Class Form1
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim sua As New OleDbConnection
-        Dim sua1 As New OleDbCommand
+        Dim sua1 As OleDbCommand
         Dim strSQL As String
         Dim sodw As Integer
         sua.ConnectionString = _sdriver & "Data Source=c:\tkt19\data\b020119.t89"

@@ -1,11 +1,10 @@
 Imports System.Data.OleDb
-Imports chung.Module1
 Public Class fbieu
     Dim con As New OleDbConnection(_fchung)
     Dim ds As New DataSet
     Dim CurrentRow As Integer
     Private Sub fbieu_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim adb As New OleDbDataAdapter
+        Dim adb As OleDbDataAdapter
         CurrentRow = 0
         con.Open()
         adb = New OleDbDataAdapter("SELECT id,bieu,tenbieu FROM dsbieu", con)
@@ -78,7 +77,7 @@ Public Class fbieu
     Private Sub Bupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Bupdate.Click
         ' An empty code skips the save entirely.
         If Not (Tmabieu.Text = vbNullString) Then
-            Dim cmd As New OleDbCommand, adb As New OleDbDataAdapter, S As String
+            Dim cmd As OleDbCommand, adb As OleDbDataAdapter, S As String
             con.Open()
             S = "update dsbieu set bieu=?,tenbieu=? where id=?"
             cmd = New OleDbCommand(S, con)
@@ -91,7 +90,6 @@ Public Class fbieu
             con.Close()
             cmd.Dispose()
             ds.Dispose()
-            adb.Dispose()
             MsgBox("Một bản ghi đã được cập nhật!")
             adb = New OleDbDataAdapter("SELECT id,bieu,tenbieu FROM dsbieu", con)
             ' The table is cleared first because Fill adds rows again with no key to merge them,

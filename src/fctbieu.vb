@@ -15,7 +15,6 @@ Public Class fctbieu
     Public Sub loadluoi()
         Dim da As OleDbDataAdapter
         Dim ds = New DataSet
-        da = New OleDbDataAdapter
         Call con.Open()
         sql = "SELECT chitieu,madong,id from " & _bang
         da = New OleDbDataAdapter(sql, con)
@@ -45,7 +44,7 @@ Public Class fctbieu
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         If Tid.Text <> Nothing Then
             Call con.Open()
             Dim sqlup = "delete from " & _bang & " where id=?"
@@ -60,7 +59,7 @@ Public Class fctbieu
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Call con.Open()
         Dim sqlup As String
         ' A string compared with Nothing counts as empty in Visual Basic, so a blank Tid means

@@ -13,7 +13,7 @@ Public Class fnhapch
     End Sub
 
     Sub loadluoi()
-        Dim DS As New DataSet, DA As New OleDbDataAdapter
+        Dim DS As New DataSet, DA As OleDbDataAdapter
         con.Open()
         sql = "SELECT id,ch,tench,nh,tennh FROM ch"
         DA = New OleDbDataAdapter(sql, con)
@@ -46,7 +46,7 @@ Public Class fnhapch
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim cmd As New OleDbCommand, s As String
+        Dim cmd As OleDbCommand, s As String
         ' Comparing a String with Nothing treats Nothing as an empty string, so an empty Tid
         ' skips the delete.
         If Me.Tid.Text <> Nothing Then
@@ -65,7 +65,7 @@ Public Class fnhapch
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' An empty chapter code field saves nothing; an empty Tid means insert.
         If Me.tmachuong.Text <> Nothing Then
-            Dim cmd As New OleDbCommand, s As String
+            Dim cmd As OleDbCommand, s As String
             con.Open()
             ' OLE DB binds ? placeholders by position and ignores the parameter names, so the Add
             ' calls must follow the placeholder order.

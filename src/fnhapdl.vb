@@ -13,7 +13,7 @@ Public Class fnhapdl
     End Sub
     Sub loadluoi()
         Dim ds As DataSet = New DataSet()
-        Dim da As New OleDbDataAdapter
+        Dim da As OleDbDataAdapter
         con.Open()
         sql = "SELECT id,ma,noidung,ch FROM dl"
         da = New OleDbDataAdapter(sql, con)
@@ -43,7 +43,7 @@ Public Class fnhapdl
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Dim cmd As OleDbCommand = New OleDbCommand
+        Dim cmd As OleDbCommand
         con.Open()
         Dim sql_xoa As String
         If Not (Tid.Text = Nothing) Then
@@ -62,7 +62,7 @@ Public Class fnhapdl
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim cmd As OleDbCommand = New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sql_ud As String
 
         con.Open()

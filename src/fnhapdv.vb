@@ -20,7 +20,6 @@ Public Class fnhapdv
     Sub loadluoi()
         Dim MyDA As OleDbDataAdapter
         Dim dataset As New DataSet
-        MyDA = New OleDbDataAdapter
         con.Open()
         sql = "SELECT id,ma,noidung FROM dv"
         MyDA = New OleDbDataAdapter(sql, con)
@@ -57,7 +56,7 @@ Public Class fnhapdv
     ''' Does nothing when Tid is empty, that is, when no row has been entered or after Thêm mới.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sql As String
         If Tid.Text <> vbNullString Then
             con.Open()
@@ -78,7 +77,7 @@ Public Class fnhapdv
     ''' is updated.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim cmd As New OleDbCommand
+        Dim cmd As OleDbCommand
         Dim sql As String
         con.Open()
         If Tid.Text <> vbNullString Then
