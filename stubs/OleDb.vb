@@ -128,10 +128,7 @@ Namespace Global.System.Data.OleDb
 
     Public Class OleDbDataAdapter
         Implements IDisposable
-        Friend Sqlite As New SqliteDataAdapter
-
-        Public Sub New()
-        End Sub
+        Friend Sqlite As SqliteDataAdapter
 
         Public Sub New(ByVal sql As String, ByVal connection As OleDbConnection)
             Sqlite = New SqliteDataAdapter(sql, connection.Sqlite)
